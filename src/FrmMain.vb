@@ -836,7 +836,7 @@ Public Class FrmMain
         Label14.Text = "Zu bearbeitende Datei"
         GroupBox1.Text = "Grunddaten"
         Label1.Text = "Materialdicke"
-        Label4.Text = "Abstand über Werksück"
+        Label4.Text = "Abstand über Werkstück"
         Label6.Text = "Max. Frästiefe pro Durchgang"
         Label17.Text = "Tiefe im Werkstück"
         Label15.Text = "Anzahl Fräsdurchgänge"
