@@ -357,13 +357,13 @@ Public Class FrmMain
                 objWriter.Write("PA0,0;" & vbCrLf)
             End If
             If rbX300Y0.Checked = True Then
-                objWriter.Write("PA1200,0;" & vbCrLf)
+                objWriter.Write("PA12000,0;" & vbCrLf)
             End If
             If rbX0Y400.Checked = True Then
                 objWriter.Write("PA0,16000;" & vbCrLf)
             End If
             If rbX300Y400.Checked = True Then
-                objWriter.Write("PA1200,16000;" & vbCrLf)
+                objWriter.Write("PA12000,16000;" & vbCrLf)
             End If
 
             objWriter.Close()
