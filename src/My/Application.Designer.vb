@@ -4,8 +4,7 @@ Option Explicit On
 
 Namespace My
     
-    'HINWEIS: Diese Datei wird automatisch generiert. Ändern Sie sie nicht direkt. Verwenden Sie
-    ' den Projekt-Designer (Eigenschaften\Anwendung), um Änderungen vorzunehmen.
+    'Startet die Anwendung mit FrmMain als Hauptformular.
     Partial Friend Class MyApplication
         
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()>  _
