@@ -201,6 +201,7 @@ Public Class FrmMain
                 Try
                     objReader = New System.IO.StreamReader(TxtBoxSource.Text)
                 Catch ex As Exception
+                    objWriter.Close()
                     Dim meldung As String
                     If Language = 1 Then
                         meldung = ex.Message & " Lesefehler!"
@@ -246,7 +247,7 @@ Public Class FrmMain
                                 Dim strBefehl2 = Mid(strZeile, PositionOfSp, 4)
 
                                 Select Case strBefehl2
-                                    Case "SP0;"
+                                    Case "SP0;", "SP;"
                                         objWriter.Write("T:0 N:KeinWerkzeug H:0 D:0;" & vbCrLf)
                                     Case "SP1;"
                                         objWriter.Write("T:1 N:Werkzeug1 H:10 D:2;" & vbCrLf)
@@ -266,7 +267,7 @@ Public Class FrmMain
                                         objWriter.Write("T:8 N:Werkzeug8 H:10 D:2;" & vbCrLf)
                                     Case "SP9;"
                                         objWriter.Write("T:9 N:Werkzeug9 H:10 D:2;" & vbCrLf)
-                                    ' Reached for any last "SP" not followed by a single digit and
+                                    ' Reached for any last "SP" not followed by ";" or one digit and
                                     ' ";", e.g. "SP10;" gives "SP10". Only a message is shown and
                                     ' no tool line is written for it. Conversion goes on, and
                                     ' because the file is read again for each pass, the message
@@ -288,9 +289,9 @@ Public Class FrmMain
                             ' starting with PU; or PD; is replaced as a whole, so anything after
                             ' that prefix on the same line is not written.
                             Select Case strBefehl
-                                ' Lines starting with SP0 to SP9 are dropped. Their tool line, if
-                                ' any, was already written above.
-                                Case "SP0"
+                                ' Lines starting with SP; or SP0 to SP9 are dropped. Their tool
+                                ' line, if any, was already written above.
+                                Case "SP0", "SP;"
                                     Continue Do
                                 Case "SP1"
                                     Continue Do
@@ -459,6 +460,10 @@ Public Class FrmMain
                 MaxDepth = DepthPerPassage
             Else
                 mtbMaxDepth.Enabled = True
+                ' A max depth already entered sets the pass count again for the new depth.
+                If MaxDepth > 0 And DepthPerPassage < Fatness Then
+                    mtbMaxDepth_LostFocus(sender, e)
+                End If
             End If
 
             ' Deeper than the material: still one pass, locked as above, plus a warning.

@@ -11,6 +11,8 @@ Public Class InputTests
                      Assert.Equal("3", form.mtbCutPassage.Text)
                      Leave(form, form.mtbMaxDepth, "6")
                      Assert.Equal("3", form.mtbCutPassage.Text)
+                     Assert.Empty(Leave(form, form.mtbDepthPerPassage, "4"))
+                     Assert.Equal("2", form.mtbCutPassage.Text)
                  End Sub)
     End Sub
 
