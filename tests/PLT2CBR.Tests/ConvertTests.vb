@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 5: Ausführen writes NAME.cbr beside NAME.plt, the drawing once per pass.
+''' Ausführen writes NAME.cbr beside NAME.plt, the drawing once per pass.
 ''' </summary>
 Public Class ConvertTests
     Implements IDisposable

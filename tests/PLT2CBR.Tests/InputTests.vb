@@ -1,6 +1,5 @@
 ''' <summary>
-''' Jobs 3 and 4: the material boxes set the pass count and warn, and the number boxes take only
-''' numbers.
+''' The material boxes set the pass count and warn, and the number boxes take only numbers.
 ''' </summary>
 Public Class InputTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 6 to 9: the menus.
+''' The menus: language, help, info and exit.
 ''' </summary>
 Public Class MenuTests
 
