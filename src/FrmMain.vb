@@ -93,7 +93,6 @@ Public Class FrmMain
             ' An empty box gets its default written back, so the header, which uses the box text,
             ' sees it too. Defaults: retract 3, down 5, up 30, cut 6, retract speed 40.
             If mtbRetract.Text = "" Then
-                mtbRetract.Text = 0
                 mtbRetract.Text = "3"
             End If
             ' Text is converted to Single with the current culture. Text that does not parse
@@ -106,25 +105,21 @@ Public Class FrmMain
             CutPassage = mtbCutPassage.Text
 
             If mtbDownSpeed.Text = "" Then
-                mtbDownSpeed.Text = 0
                 mtbDownSpeed.Text = "5"
             End If
             DownSpeed = mtbDownSpeed.Text
 
             If mtbUpSpeed.Text = "" Then
-                mtbUpSpeed.Text = 0
                 mtbUpSpeed.Text = "30"
             End If
             UpSpeed = mtbUpSpeed.Text
 
             If mtbCutSpeed.Text = "" Then
-                mtbCutSpeed.Text = 0
                 mtbCutSpeed.Text = "6"
             End If
             CutSpeed = mtbCutSpeed.Text
 
             If mtbRetractSpeed.Text = "" Then
-                mtbRetractSpeed.Text = 0
                 mtbRetractSpeed.Text = "40"
             End If
             RetractSpeed = mtbRetractSpeed.Text
@@ -238,7 +233,6 @@ Public Class FrmMain
                                 objWriter.Write("T:1 N:Werkzeug1 H:10 D:2;" & vbCrLf)
                             End If
                         Else
-                            PositionOfSp = 0
                             ' InStrRev finds the last "SP" in the line and Mid takes four
                             ' characters from there, e.g. "PU;SP2;" gives "SP2;". Only this last
                             ' tool select in a line is mapped.
