@@ -14,13 +14,14 @@ Public Class FrmMain
     Dim CutSpeed As Single
     Dim RetractSpeed As Single
 
-    Dim Divider As Single
-    Dim EffectiveCuttingDepthPerPassage As Single
+    Dim Quotient As Single
+    Dim PassageDepth As Single
     ''' <summary>
-    ''' Decimal keeps the summed pass depths exact. The Single copy is the value that gets written.
+    ''' The step per pass and the depth of the current pass. Decimal keeps the summed depths exact;
+    ''' PassageDepth is the Single copy that gets written.
     ''' </summary>
-    Dim EffectiveCuttingDepth As Decimal
-    Dim dEffectiveCuttingDepthPerPassage As Decimal
+    Dim DepthStep As Decimal
+    Dim dPassageDepth As Decimal
 
     ''' <summary>
     ''' Number of passes. It stays 0 until a depth box loses focus, and btnExecute stops with a
@@ -138,7 +139,7 @@ Public Class FrmMain
 
             ' Step per pass, rounded to one decimal. Example: MaxDepth 5 over 3 passes gives
             ' 1.666…, so the step is 1.7.
-            EffectiveCuttingDepth = Math.Round((MaxDepth / AnzahlDurchgaenge), 1)
+            DepthStep = Math.Round((MaxDepth / AnzahlDurchgaenge), 1)
 
             If TxtBoxSource.Text = "" Then
                 If Language = 1 Then
@@ -180,16 +181,16 @@ Public Class FrmMain
                 ' The depth of pass n (counting from 0) is (n + 1) times the step, summed as
                 ' Decimal. With a step of 1.7 the passes reach 1.7, 3.4 and so on.
                 If DurchgangsZaehler = 0 Then
-                    dEffectiveCuttingDepthPerPassage = EffectiveCuttingDepth
-                    EffectiveCuttingDepthPerPassage = Convert.ToSingle(dEffectiveCuttingDepthPerPassage)
+                    dPassageDepth = DepthStep
+                    PassageDepth = Convert.ToSingle(dPassageDepth)
                 Else
-                    dEffectiveCuttingDepthPerPassage = dEffectiveCuttingDepthPerPassage + EffectiveCuttingDepth
-                    EffectiveCuttingDepthPerPassage = Convert.ToSingle(dEffectiveCuttingDepthPerPassage)
+                    dPassageDepth = dPassageDepth + DepthStep
+                    PassageDepth = Convert.ToSingle(dPassageDepth)
                 End If
                 ' The last pass always goes to MaxDepth exactly, whatever rounding did to the
                 ' step. With 5 mm over 3 passes the depths are 1.7, 3.4 and 5, not 5.1.
                 If DurchgangsZaehler = AnzahlDurchgaenge - 1 Then
-                    EffectiveCuttingDepthPerPassage = MaxDepth
+                    PassageDepth = MaxDepth
                 End If
 
                 Dim objReader As System.IO.StreamReader
@@ -326,7 +327,7 @@ Public Class FrmMain
                                     Else
                                         ' Example: a pass depth of 3.4 is written as 40 × 3.4,
                                         ' about 136.
-                                        objWriter.Write("@ZA " & 40 * EffectiveCuttingDepthPerPassage & ";" & vbCrLf &
+                                        objWriter.Write("@ZA " & 40 * PassageDepth & ";" & vbCrLf &
                                                             "VS " & CutSpeed & ";" & vbCrLf)
 
                                     End If
@@ -521,14 +522,14 @@ Public Class FrmMain
                     Exit Try
                 Else
                     ' Example: 5 / 2 = 2.5 gives 3 passes; 6 / 2 = 3 gives exactly 3.
-                    Divider = MaxDepth / DepthPerPassage
-                    If Int(Divider) = Divider Then
+                    Quotient = MaxDepth / DepthPerPassage
+                    If Int(Quotient) = Quotient Then
                         'Divided without Remainder
-                        AnzahlDurchgaenge = Divider
+                        AnzahlDurchgaenge = Quotient
                         mtbCutPassage.Text = AnzahlDurchgaenge
                     Else
-                        'Divider with Remainder
-                        AnzahlDurchgaenge = Int(Divider) + 1
+                        'Divided with Remainder
+                        AnzahlDurchgaenge = Int(Quotient) + 1
                         mtbCutPassage.Text = AnzahlDurchgaenge
                     End If
                 End If
