@@ -570,11 +570,11 @@ Public Class FrmMain
         End Try
     End Sub
 
-    Private Sub InfoToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles InfoToolStripMenuItem1.Click
+    Private Sub InfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InfoToolStripMenuItem.Click
         info.ShowDialog()
     End Sub
 
-    Private Sub InfoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InfoToolStripMenuItem.Click
+    Private Sub HelpToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem.Click
         Help.ShowDialog()
     End Sub
 
@@ -798,9 +798,9 @@ Public Class FrmMain
         DeutschToolStripMenuItem.Text = "Deutsch"
         EnglishToolStripMenuItem.Text = "English"
         BeendenToolStripMenuItem.Text = "Exit"
-        ToolStripMenuItem1.Text = "Help"
-        InfoToolStripMenuItem.Text = "Help"
-        InfoToolStripMenuItem1.Text = "Info"
+        HilfeToolStripMenuItem.Text = "Help"
+        HelpToolStripMenuItem.Text = "Help"
+        InfoToolStripMenuItem.Text = "Info"
         Label14.Text = "File to process"
         GroupBox1.Text = "Basic data"
         Label1.Text = "Thickness of the material"
@@ -830,9 +830,9 @@ Public Class FrmMain
         DeutschToolStripMenuItem.Text = "Deutsch"
         EnglishToolStripMenuItem.Text = "English"
         BeendenToolStripMenuItem.Text = "Beenden"
-        ToolStripMenuItem1.Text = "Hilfe"
-        InfoToolStripMenuItem.Text = "Hilfe"
-        InfoToolStripMenuItem1.Text = "Info"
+        HilfeToolStripMenuItem.Text = "Hilfe"
+        HelpToolStripMenuItem.Text = "Hilfe"
+        InfoToolStripMenuItem.Text = "Info"
         Label14.Text = "Zu bearbeitende Datei"
         GroupBox1.Text = "Grunddaten"
         Label1.Text = "Materialdicke"

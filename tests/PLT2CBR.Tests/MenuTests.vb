@@ -18,12 +18,12 @@ Public Class MenuTests
 
     <Fact>
     Sub HelpOpensTheHelpDialog()
-        WithForm(Sub(form) Assert.Equal({"Hilfe"}, Titles(Sub() form.InfoToolStripMenuItem.PerformClick())))
+        WithForm(Sub(form) Assert.Equal({"Hilfe"}, Titles(Sub() form.HelpToolStripMenuItem.PerformClick())))
     End Sub
 
     <Fact>
     Sub InfoOpensTheInfoDialog()
-        WithForm(Sub(form) Assert.Equal({"Info"}, Titles(Sub() form.InfoToolStripMenuItem1.PerformClick())))
+        WithForm(Sub(form) Assert.Equal({"Info"}, Titles(Sub() form.InfoToolStripMenuItem.PerformClick())))
     End Sub
 
     <Fact>
