@@ -34,7 +34,7 @@ Public Class FrmMain
     ''' Count of decimal separators typed, shared by all numeric boxes. Every LostFocus and every
     ''' Back or Delete resets it to 0.
     ''' </summary>
-    Dim intCounter As Short = 0
+    Dim intSeparatorCounter As Short = 0
     ''' <summary>
     ''' 1 shows German texts. Any other value takes the English branches.
     ''' </summary>
@@ -394,13 +394,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
     ''' <summary>
@@ -418,7 +418,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub mtbFatness_LostFocus(sender As Object, e As EventArgs) Handles mtbFatness.LostFocus
         Try
-            intCounter = 0
+            intSeparatorCounter = 0
             If mtbFatness.Text = "" Then
                 mtbFatness.Text = 0
             End If
@@ -441,7 +441,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub mtbDepthPerPassage_LostFocus(sender As Object, e As EventArgs) Handles mtbDepthPerPassage.LostFocus
         Try
-            intCounter = 0
+            intSeparatorCounter = 0
             If mtbDepthPerPassage.Text = "" Then
                 mtbDepthPerPassage.Text = 0
             End If
@@ -500,7 +500,7 @@ Public Class FrmMain
     ''' </summary>
     Private Sub mtbMaxDepth_LostFocus(sender As Object, e As EventArgs) Handles mtbMaxDepth.LostFocus
         Try
-            intCounter = 0
+            intSeparatorCounter = 0
             If mtbMaxDepth.Text = "" Then
                 mtbMaxDepth.Text = 0
             End If
@@ -589,13 +589,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -616,13 +616,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -643,13 +643,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -670,13 +670,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -697,13 +697,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -724,13 +724,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -751,13 +751,13 @@ Public Class FrmMain
             End If
         End If
         If e.KeyCode = Keys.OemPeriod Or e.KeyCode = Keys.Oemcomma Or e.KeyCode = Keys.Decimal Then
-            intCounter = intCounter + 1
-            If intCounter > 1 Then
+            intSeparatorCounter = intSeparatorCounter + 1
+            If intSeparatorCounter > 1 Then
                 nonNumberEntered = True
             End If
         End If
         If e.KeyCode = Keys.Back Or e.KeyCode = Keys.Delete Then
-            intCounter = 0
+            intSeparatorCounter = 0
         End If
     End Sub
 
@@ -768,23 +768,23 @@ Public Class FrmMain
     End Sub
 
     Private Sub mtbCutSpeed_LostFocus(sender As Object, e As EventArgs) Handles mtbCutSpeed.LostFocus
-        intCounter = 0
+        intSeparatorCounter = 0
     End Sub
 
     Private Sub mtbDownSpeed_LostFocus(sender As Object, e As EventArgs) Handles mtbDownSpeed.LostFocus
-        intCounter = 0
+        intSeparatorCounter = 0
     End Sub
 
     Private Sub mtbRetract_LostFocus(sender As Object, e As EventArgs) Handles mtbRetract.LostFocus
-        intCounter = 0
+        intSeparatorCounter = 0
     End Sub
 
     Private Sub mtbRetractSpeed_LostFocus(sender As Object, e As EventArgs) Handles mtbRetractSpeed.LostFocus
-        intCounter = 0
+        intSeparatorCounter = 0
     End Sub
 
     Private Sub mtbUpSpeed_LostFocus(sender As Object, e As EventArgs) Handles mtbUpSpeed.LostFocus
-        intCounter = 0
+        intSeparatorCounter = 0
     End Sub
 
     ''' <summary>
